@@ -87,9 +87,9 @@ Public Class Sales
         Select Case taxInteger
             Case salesTax.LOCAL
                 taxTotalDecimal = LOCALDecimal
-            Case salesTax.STATE
+            Case salesTax.StateAndLocal
                 taxTotalDecimal = LOCALDecimal + STATEDecimal
-            Case salesTax.FEDERAL
+            Case salesTax.FederalAndStateAndLocal
                 taxTotalDecimal = LOCALDecimal + STATEDecimal + FEDERALDecimal
         End Select
     End Sub
