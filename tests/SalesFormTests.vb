@@ -57,9 +57,11 @@ Public Class SalesFormTests
             ("-5", "3", 0, "priceTextBox", "Price must not be negative."),
             ("10", "-3", 0, "quantityTextBox", "Quantity must be a positive integer value.")}
             Dim form As salesForm = OpenSalesForm()
+            Dim totalsBefore = (Sales.salesTotalDecimal, Sales.totalOfAllTaxesDecimal)
             RecordItem(form, refusal.Item1, refusal.Item2, refusal.Item3)
             Assert.Equal(refusal.Item5, form.ErrorProvider1.GetError(form.Controls(refusal.Item4)))
             Assert.Equal("", form.extendedPriceLabel.Text)
+            Assert.Equal(totalsBefore, (Sales.salesTotalDecimal, Sales.totalOfAllTaxesDecimal))
             form.Close()
         Next
     End Sub
@@ -125,17 +127,6 @@ Public Class SalesFormTests
             RecordItem(form, "10", quantity.Item1, salesTax.Local)
             Assert.Equal(quantity.Item2.ToString("C"), form.extendedPriceLabel.Text)
         Next
-        form.Close()
-    End Sub
-
-    <Fact>
-    Public Sub RejectedItemLeavesTheTotalsAsTheyWere()
-        Dim form As salesForm = OpenSalesForm()
-        Dim salesBefore As Decimal = Sales.salesTotalDecimal
-        Dim taxesBefore As Decimal = Sales.totalOfAllTaxesDecimal
-        RecordItem(form, "10", "-3", salesTax.Local)
-        Assert.Equal(salesBefore, Sales.salesTotalDecimal)
-        Assert.Equal(taxesBefore, Sales.totalOfAllTaxesDecimal)
         form.Close()
     End Sub
 End Class
