@@ -85,7 +85,7 @@ Public Class Sales
     Private Sub CalculateTaxes()
         ' An unmatched code leaves the rate at 0, so no tax is added.
         Select Case taxInteger
-            Case salesTax.LOCAL
+            Case salesTax.Local
                 taxTotalDecimal = LOCALDecimal
             Case salesTax.StateAndLocal
                 taxTotalDecimal = LOCALDecimal + STATEDecimal
